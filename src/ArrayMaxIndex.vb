@@ -1,0 +1,55 @@
+Module ArrayMaxIndex
+
+    Function MaxIndexSerch(ByRef Array As Double(), ByRef value As Double) As Integer
+        Dim i, A, B As Integer
+        Dim C As Double
+
+        C = Array(0)
+
+        For i = 0 To n / 2 - 1
+            If C < Array(i) Then
+                C = Array(i)
+                value = Array(i)
+                ' If no bin beats Array(0), A stays 0 and value is left unchanged.
+                A = i
+            End If
+        Next
+
+        B = A
+        MaxIndexSerch = B
+
+    End Function
+
+    Function HPF150HzMax(ByRef Array As Double(), ByRef value As Double) As Integer
+        Dim hz As Double, freNo As Integer
+        Dim i, A, B As Integer
+        Dim C As Double
+
+        C = Array(0)
+
+        If Form1.optf11.Checked Then
+            ' hz is the width of one frequency bin.
+            hz = 44100 / 4 / n
+        End If
+        If Form1.optf22.Checked Then
+            hz = 44100 / 2 / n
+        End If
+
+        ' With optf22 and n=1024, hz is about 21.53, so the search starts at bin 7.
+        freNo = 150 / hz
+
+        ' Only bins below n/2 are searched.
+        For i = freNo To n / 2 - 1
+            If C < Array(i) Then
+                C = Array(i)
+                value = Array(i)
+                A = i
+            End If
+        Next
+
+        B = A
+        HPF150HzMax = B
+
+    End Function
+
+End Module
