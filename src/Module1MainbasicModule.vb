@@ -259,7 +259,7 @@ L0:
 
     ' （実験条件に応じて、追加 deploy）
     If Form1.optWinHamm.Checked = True Then
-      PrintLine(2, "WindowFunction=hammingﾞ")
+      PrintLine(2, "WindowFunction=hamming")
     ElseIf Form1.optWinHamm.Checked = False Then
       PrintLine(2, "WindowFunction=rectangular")
     End If

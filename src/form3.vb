@@ -151,6 +151,10 @@ Friend Class Form3
         resp(0) = closes(respo(0))
     End Sub
 
+    Private Sub StopItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles StopItem.Click
+        StopLoop()
+    End Sub
+
     Private Sub SaveWaveSpectrumItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveWaveSpectrumItem.Click
         saveWave()
     End Sub

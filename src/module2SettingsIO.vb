@@ -199,7 +199,7 @@ thingf1:
 
         'Form2 form
         If Form2.WindowState <> FormWindowState.Normal Then
-            GoTo Jumporf2
+            GoTo thingf2
         End If
         Form2.Top = VB6.TwipsToPixelsY(ELE(4))
         Form2.Left = VB6.TwipsToPixelsX(ELE(5))
