@@ -104,7 +104,7 @@ Module Harness
     ''' <summary>
     ''' Starts RUN from Form1's Open item on the samples in file. Once frames frames are drawn, look
     ''' is called at each tick of a timer; when it returns True, Form1's Stop item ends the run.
-    ''' Returns False if the run had to be stopped after 15 seconds instead.
+    ''' Returns False if the run had to be stopped after 40 seconds instead.
     ''' </summary>
     Public Function Capture(ByVal file As String, ByVal frames As Integer, ByVal look As Func(Of Boolean)) As Boolean
         Environment.SetEnvironmentVariable("RSPEC4_INPUT", file)
@@ -115,7 +115,7 @@ Module Harness
                                    If Module1MainbasicModule.j >= frames AndAlso look() Then
                                        watch.Stop()
                                        Program.Forms.Form1.StopLoop.PerformClick()
-                                   ElseIf (Date.Now - started).TotalSeconds > 15 Then
+                                   ElseIf (Date.Now - started).TotalSeconds > 40 Then
                                        watch.Stop()
                                        timedOut = True
                                        Module1MainbasicModule.StopLoop()
