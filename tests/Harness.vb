@@ -129,9 +129,7 @@ Module Harness
 
     ''' <summary>Raises a protected On... event method of a control, as a user's action would.</summary>
     Public Sub Raise(ByVal target As Object, ByVal method As String, ByVal e As EventArgs)
-        Dim m As MethodInfo = target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing)
-        If m Is Nothing Then m = target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic)
-        m.Invoke(target, {e})
+        target.GetType().GetMethod(method, BindingFlags.Instance Or BindingFlags.NonPublic, Nothing, {e.GetType()}, Nothing).Invoke(target, {e})
     End Sub
 
     ''' <summary>
