@@ -4,13 +4,13 @@ Module ArrayMaxIndex
         Dim i, A, B As Integer
         Dim C As Double
 
-        C = Array(0)
+        ' Magnitudes are never negative, so the first bin searched always sets C, value and A.
+        C = -1
 
         For i = 0 To n / 2 - 1
             If C < Array(i) Then
                 C = Array(i)
                 value = Array(i)
-                ' If no bin beats Array(0), A stays 0 and value is left unchanged.
                 A = i
             End If
         Next
@@ -25,7 +25,8 @@ Module ArrayMaxIndex
         Dim i, A, B As Integer
         Dim C As Double
 
-        C = Array(0)
+        ' As in MaxIndexSerch: bin freNo, the first searched, always sets C, value and A.
+        C = -1
 
         If Form1.optf11.Checked Then
             ' hz is the width of one frequency bin.

@@ -5,21 +5,32 @@ Imports System.IO
 ''' </summary>
 Public Class RuleTests
 
+    ''' <summary>
+    ''' On silence no bin beats bin 0: the max stays there, the HPF peak on the first bin it
+    ''' searches, and both read 0, not the last tone's value.
+    ''' </summary>
     <Fact>
-    Public Sub HpfPeakPassesOverALouderToneBelow150Hz()
+    Public Sub HpfPeakPassesOverALouderToneBelow150HzAndSilenceReadsZero()
         OnUi(Sub()
                  Ready()
                  Program.Forms.Form1.chkSPCmax.Checked = True
                  Program.Forms.Form1.chkSPCmaxHPF.Checked = True
-                 Dim max As String = Nothing, hpf As String = Nothing
-                 Assert.True(Capture(ToneFile(1024, 3, 90, 40, 30), 2,
-                                     Function()
-                                         max = Program.Forms.Form3.Lbl_max.Text
-                                         hpf = Program.Forms.Form3.Lbl_maxHPF.Text
-                                         Return Program.Forms.Form3.Lbl_maxHPF.Visible
-                                     End Function))
-                 Assert.StartsWith("♪max: 65Hz", max)
-                 Assert.StartsWith("♪peak: 861Hz", hpf)
+                 For Each silent As Boolean In {False, True}
+                     Dim max As String = Nothing, hpf As String = Nothing
+                     Assert.True(Capture(If(silent, ToneFile(1024), ToneFile(1024, 3, 90, 40, 30)), 2,
+                                         Function()
+                                             max = Program.Forms.Form3.Lbl_max.Text
+                                             hpf = Program.Forms.Form3.Lbl_maxHPF.Text
+                                             Return Program.Forms.Form3.Lbl_maxHPF.Visible
+                                         End Function))
+                     If silent Then
+                         Assert.Equal("♪max: 0Hz ;  0", max)
+                         Assert.Equal("♪peak: 151Hz ;  0 ; HPF(150Hz)", hpf)
+                     Else
+                         Assert.StartsWith("♪max: 65Hz", max)
+                         Assert.StartsWith("♪peak: 861Hz", hpf)
+                     End If
+                 Next
              End Sub)
     End Sub
 
