@@ -712,6 +712,9 @@ L0:
         End If
     Next i
 
+    ' Each frame brings two new bitmaps, so the pictures' previous ones are freed first.
+    If Form2.Picture1.Image IsNot Nothing Then Form2.Picture1.Image.Dispose()
+    If Form3.Picture1.Image IsNot Nothing Then Form3.Picture1.Image.Dispose()
     Form2.Picture1.Image = waveBMP
     Form3.Picture1.Image = spectrumBMP
 

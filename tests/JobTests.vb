@@ -43,8 +43,13 @@ Public Class JobTests
                  Program.Forms.Form2.StatusBar1.Panels(1).Text = ""
                  Dim samples As Byte() = File.ReadAllBytes(ToneFile(512, 20, 60))
                  Dim sameSamples As Boolean = False, wave As Integer = 0, spectrum As Integer = 0
+                 Dim firstWave As Image = Nothing, firstSpectrum As Image = Nothing
                  Assert.True(Capture(ToneFile(512, 20, 60), 1,
                                      Function()
+                                         If firstWave Is Nothing Then
+                                             firstWave = Program.Forms.Form2.Picture1.Image
+                                             firstSpectrum = Program.Forms.Form3.Picture1.Image
+                                         End If
                                          If Not Program.Forms.Form2.StatusBar1.Panels(1).Text.EndsWith("kbps") Then Return False
                                          sameSamples = True
                                          For k As Integer = 0 To 511
@@ -63,6 +68,9 @@ Public Class JobTests
                  Assert.Equal("22.05kS/s   512pt", Program.Forms.Form3.Label1.Text)
                  Assert.NotNull(Program.Forms.Form2.Picture1.Image)
                  Assert.NotNull(Program.Forms.Form3.Picture1.Image)
+                 ' A frame's pictures are freed when the next frame's replace them.
+                 Assert.Throws(Of ArgumentException)(Function() firstWave.Width)
+                 Assert.Throws(Of ArgumentException)(Function() firstSpectrum.Width)
              End Sub)
     End Sub
 
