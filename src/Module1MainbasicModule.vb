@@ -115,8 +115,7 @@ Module Module1MainbasicModule
     Dim SaveFileDialog1 As New SaveFileDialog
     Dim ret As Integer
 
-    ' Any error jumps to L0 and ends the function without a message. The result is never assigned,
-    ' so it returns False on every path.
+    ' Any error jumps to L0, which shows it, closes file number 2 and returns False.
     On Error GoTo L0
 
     '    ↑ファイル保存ダイアログを表示する
@@ -223,8 +222,15 @@ Module Module1MainbasicModule
          (outfile_wave & "RSPEC8-SPECTRUM.bmp", _
          System.Drawing.Imaging.ImageFormat.Bmp)
 
+    saveWave = True
     Exit Function
 L0:
+    MsgBox(Err.Description)
+    Resume L1
+L1:
+    ' On a disk that is still full the close fails too; the next save's close then frees number 2.
+    On Error Resume Next
+    FileClose(2)
   End Function
 
   Function saveSpectrum() As Boolean
@@ -274,8 +280,15 @@ L0:
 
     FileClose(2)
 
+    saveSpectrum = True
     Exit Function
 L0:
+    MsgBox(Err.Description)
+    Resume L1
+L1:
+    ' On a disk that is still full the close fails too; the next save's close then frees number 2.
+    On Error Resume Next
+    FileClose(2)
   End Function
 
   Function copy2clipbordWave()
