@@ -661,8 +661,8 @@ L1:
         ' SpectrumGraph: Spectrum , Not f to f/2, accept FFT spectrum only f0 to f/2
 
         If Form1.chkFF.Checked = True Then
-            If 0 < (i) < n / 2 Then
-                ' Divided by n / 2, so bin n / 2 reaches the right edge Sx. With chkFF off the
+            If 0 < (i) And (i) < n / 2 Then
+                ' Divided by n / 2, so bin n / 2 would lie on the right edge Sx. With chkFF off the
                 ' divisor is n, and all n bins share the width.
                 x_indexSp1 = (i - 1.0#) / (n / 2)
                 x_indexSp1 = Sx * (x_indexSp1)
@@ -1089,6 +1089,8 @@ L1:
 
       ' Compute fps the loop: AP0
       tm = TimeOfDay.TimeOfDay.TotalSeconds - tm
+      ' A window that crosses midnight gets the day's seconds back.
+      If tm < 0 Then tm = tm + 86400
 
       ' The literal 100 must equal fpsloopcountUnit, the frame count that triggers this call.
       ' Example: 100 frames in 2.5 s give fps = 40.
