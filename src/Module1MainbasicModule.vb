@@ -293,12 +293,12 @@ L1:
 
   Function copy2clipbordWave()
 
-    ' The blank bitmap is replaced below by the picture box's current image. Passing True to
-    ' SetDataObject keeps the data on the clipboard after the application exits.
+    ' The blank bitmap is replaced below by the picture box's current image, once a frame has set
+    ' one. Passing True to SetDataObject keeps the data on the clipboard after the application exits.
     Dim _bmp2 As Image = _
         New Bitmap(Form2.Picture1.Width, Form2.Picture1.Height)
     'PictureBox2のイメージをコピー
-    _bmp2 = Form2.Picture1.Image
+    If Form2.Picture1.Image IsNot Nothing Then _bmp2 = Form2.Picture1.Image
     'クリップボードに設定する
     Clipboard.SetDataObject(_bmp2, True)
 
@@ -309,7 +309,7 @@ L1:
     Dim _bmp2 As Image = _
         New Bitmap(Form2.Picture1.Width, Form2.Picture1.Height)
     'PictureBox2のイメージをコピー
-    _bmp2 = Form3.Picture1.Image
+    If Form3.Picture1.Image IsNot Nothing Then _bmp2 = Form3.Picture1.Image
     'クリップボードに設定する
     Clipboard.SetDataObject(_bmp2, True)
 

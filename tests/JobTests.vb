@@ -190,11 +190,17 @@ Public Class JobTests
 
     ''' <summary>
     ''' Mono's X11 clipboard takes no pictures, so what is copied can't be read back here: this shows
-    ''' that both items hand their graph's picture on without an error.
+    ''' that both items hand their graph's picture on without an error, and a blank one before any
+    ''' frame, from graph windows that have not been shown.
     ''' </summary>
     <Fact>
     Public Sub J09_CopyHandsEachPictureToTheClipboard()
         OnUi(Sub()
+                 Ready()
+                 Program.Forms.Form2.Close()
+                 Program.Forms.Form3.Close()
+                 Program.Forms.Form1.ToolStripMenuItem3.PerformClick()
+                 Program.Forms.Form1.ToolStripMenuItem4.PerformClick()
                  Ready()
                  Assert.True(Capture(ToneFile(512, 20, 60), 1, Function() True))
                  Program.Forms.Form1.ToolStripMenuItem3.PerformClick()
