@@ -45,7 +45,7 @@ Partial Class Form2
         Me.Separator2 = New System.Windows.Forms.ToolStripSeparator()
         Me.AlphaItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ColorWaveItem = New System.Windows.Forms.ToolStripMenuItem()
-        Me.SetTransparentWavetem = New System.Windows.Forms.ToolStripMenuItem()
+        Me.SetTransparentWaveItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.WaveOpacity8 = New System.Windows.Forms.ToolStripComboBox()
         Me.ToolStripSeparator8 = New System.Windows.Forms.ToolStripSeparator()
         Me.ColorSpectrumItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -209,7 +209,7 @@ Partial Class Form2
         '
         'AlphaItem
         '
-        Me.AlphaItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ColorWaveItem, Me.SetTransparentWavetem, Me.WaveOpacity8, Me.ToolStripSeparator8, Me.ColorSpectrumItem, Me.SetTransparentSpectrumItem, Me.SpectrumOpacity8})
+        Me.AlphaItem.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.ColorWaveItem, Me.SetTransparentWaveItem, Me.WaveOpacity8, Me.ToolStripSeparator8, Me.ColorSpectrumItem, Me.SetTransparentSpectrumItem, Me.SpectrumOpacity8})
         Me.AlphaItem.Enabled = False
         Me.AlphaItem.Name = "AlphaItem"
         Me.AlphaItem.Size = New System.Drawing.Size(154, 22)
@@ -221,11 +221,11 @@ Partial Class Form2
         Me.ColorWaveItem.Size = New System.Drawing.Size(197, 22)
         Me.ColorWaveItem.Text = "Color(Wave)..."
         '
-        'SetTransparentWavetem
+        'SetTransparentWaveItem
         '
-        Me.SetTransparentWavetem.Name = "SetTransparentWavetem"
-        Me.SetTransparentWavetem.Size = New System.Drawing.Size(197, 22)
-        Me.SetTransparentWavetem.Text = "Reset(transparent mode)"
+        Me.SetTransparentWaveItem.Name = "SetTransparentWaveItem"
+        Me.SetTransparentWaveItem.Size = New System.Drawing.Size(197, 22)
+        Me.SetTransparentWaveItem.Text = "Reset(transparent mode)"
         '
         'WaveOpacity8
         '
@@ -485,7 +485,7 @@ Partial Class Form2
     Friend WithEvents ExitItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents AlphaItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents ColorWaveItem As System.Windows.Forms.ToolStripMenuItem
-    Friend WithEvents SetTransparentWavetem As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents SetTransparentWaveItem As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents WaveOpacity8 As System.Windows.Forms.ToolStripComboBox
     Friend WithEvents ToolStripSeparator8 As System.Windows.Forms.ToolStripSeparator
     Friend WithEvents ColorSpectrumItem As System.Windows.Forms.ToolStripMenuItem

@@ -150,7 +150,7 @@ Friend Class Form2
 	''' <summary>
 	''' Resets to 1.0, the same value the opacity box starts with.
 	''' </summary>
-	Private Sub SetTransparentWavetem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetTransparentWavetem.Click
+	Private Sub SetTransparentWaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SetTransparentWaveItem.Click
 		alphaSettings.WaveAlpha(1.0#)
 	End Sub
 

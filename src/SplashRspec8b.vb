@@ -6,7 +6,7 @@ Public Class SplashRspec8b
 
     End Sub
 
-    Private Sub SplashScreen1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub SplashRspec8b_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
     
     End Sub
 

@@ -17,7 +17,7 @@ Friend Class Form3
         AlwaysOnTopButtonSetting()
     End Sub
 
-    Private Sub Form2_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
+    Private Sub Form3_Activated(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         noabscancel()
     End Sub
 
@@ -143,11 +143,11 @@ Friend Class Form3
 
     End Sub
 
-    Private Sub OpenItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenItem.Click
+    Private Sub OpenItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenItem.Click
         RUN()
     End Sub
 
-    Private Sub CloseItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseItem.Click
+    Private Sub CloseItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CloseItem.Click
         resp(0) = closes(respo(0))
     End Sub
 
@@ -155,7 +155,7 @@ Friend Class Form3
         StopLoop()
     End Sub
 
-    Private Sub SaveWaveSpectrumItem_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveWaveSpectrumItem.Click
+    Private Sub SaveWaveSpectrumItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles SaveWaveSpectrumItem.Click
         saveWave()
     End Sub
 
@@ -176,7 +176,7 @@ Friend Class Form3
     End Sub
 
 
-    Private Sub SetTransparentWavetem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub SetTransparentWaveItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         WaveAlpha(1)
     End Sub
     Private Sub SetTransparentSpectrumItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
