@@ -1,7 +1,7 @@
 Module ArrayMaxIndex
 
     Function MaxIndexSerch(ByRef Array As Double(), ByRef value As Double) As Integer
-        Dim i, A, B As Integer
+        Dim i, A As Integer
         Dim C As Double
 
         ' Magnitudes are never negative, so the first bin searched always sets C, value and A.
@@ -15,14 +15,13 @@ Module ArrayMaxIndex
             End If
         Next
 
-        B = A
-        MaxIndexSerch = B
+        MaxIndexSerch = A
 
     End Function
 
     Function HPF150HzMax(ByRef Array As Double(), ByRef value As Double) As Integer
         Dim hz As Double, freNo As Integer
-        Dim i, A, B As Integer
+        Dim i, A As Integer
         Dim C As Double
 
         ' As in MaxIndexSerch: bin freNo, the first searched, always sets C, value and A.
@@ -48,8 +47,7 @@ Module ArrayMaxIndex
             End If
         Next
 
-        B = A
-        HPF150HzMax = B
+        HPF150HzMax = A
 
     End Function
 

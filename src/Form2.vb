@@ -69,9 +69,7 @@ Friend Class Form2
 	End Sub
 	
 	Private Sub Picture1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Picture1.MouseMove
-		Dim ShiftDown As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000          ' Bits 16-18
 		Dim X As Single = e.X
-		Dim Y As Single = e.Y
 		
 		frmCur.Label2.Text = "time"
 		
@@ -93,10 +91,6 @@ Friend Class Form2
 	End Sub
 	
 	Private Sub Picture1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Picture1.MouseClick
-		Dim Button As Short = e.Button \ &H100000
-		Dim ShiftDown As Short = System.Windows.Forms.Control.ModifierKeys \ &H10000
-		
-		Dim cstrip As New System.Windows.Forms.ContextMenuStrip
 	End Sub
 
     Private Sub OpenItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenItem.Click

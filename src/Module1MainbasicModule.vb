@@ -163,9 +163,6 @@ Module Module1MainbasicModule
     PrintLine(2, linedata)
 
     Dim FFT_a As Double
-    Dim FFT_m As Integer
-
-    Dim x_index As Double
 
     If Form1.optf11.Checked = True Then
       ' Sample period in microseconds, e.g. 1000000 / 11025 ≈ 90.70 µs.
@@ -464,10 +461,6 @@ L1:
 
     Const Ma = 128
 
-    Dim rr As Integer
-    Dim gg As Integer
-    Dim bb As Integer
-    Dim gd As Integer
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -522,13 +515,8 @@ L1:
 
 
 
-    Dim maxindexFav As Integer
-    Dim maxindexFavHPF As Integer
-
     Dim mainedata As Integer
-    Dim mainedataHPF As Integer
     Dim avveradata As Integer
-    Dim avveradataHPF As Integer
     Dim linedata_freq As Double
 
     Dim x_indexWav1 As Single
@@ -797,10 +785,6 @@ L1:
   Function noabscancel2()
 
     Const Ma = 128
-    Dim rr As Integer
-    Dim gg As Integer
-    Dim bb As Integer
-    Dim gd As Integer
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -866,10 +850,6 @@ L1:
 
     Const Ma = 128
 
-    Dim rr As Integer
-    Dim gg As Integer
-    Dim bb As Integer
-    Dim gf As Integer
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -933,10 +913,6 @@ L1:
   Function noabs()
 
     Const Ma = 128
-    Dim rr As Integer
-    Dim gg As Integer
-    Dim bb As Integer
-    Dim gd As Integer
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -999,10 +975,6 @@ L1:
 
     Const Ma = 128
 
-    Dim rr As Integer
-    Dim gg As Integer
-    Dim bb As Integer
-    Dim gf As Integer
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer

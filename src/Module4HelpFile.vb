@@ -12,17 +12,15 @@ Module Module4HelpFile
     Private HelpFilePath As String
 
     Public Function ReadmeOpen() As Object
-        Dim hwnd As Integer
         HelpFilePath = My.Application.Info.DirectoryPath & "\rspec8b.chm"
         ' The help window is owned by the splash form's handle.
-        hwnd = HTMLHelp(SplashRspec8b.Handle.ToInt32, HelpFilePath, HH_DISPLAY_TOPIC, 0)
+        HTMLHelp(SplashRspec8b.Handle.ToInt32, HelpFilePath, HH_DISPLAY_TOPIC, 0)
 
     End Function
     Public Function ReadmeClose() As Object
 
-        Dim hwnd As Integer
         HelpFilePath = My.Application.Info.DirectoryPath & "\rspec6b.chm"
         ' HH_CLOSE_ALL closes every help window this program opened.
-        hwnd = HTMLHelp(SplashRspec8b.Handle.ToInt32, HelpFilePath, HH_CLOSE_ALL, 0)
+        HTMLHelp(SplashRspec8b.Handle.ToInt32, HelpFilePath, HH_CLOSE_ALL, 0)
     End Function
 End Module

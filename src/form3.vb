@@ -81,11 +81,7 @@ Friend Class Form3
     End Sub
 
     Private Sub Picture1_MouseMove(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Picture1.MouseMove
-        Dim shiftKeyIsDown As Short = Control.ModifierKeys \ &H10000
-
-
         Dim x As Single = e.X
-        Dim y As Single = e.Y
 
         frmCur.Label2.Text = "frequency"
         If Form1.chkFF.Checked = False Then
@@ -136,11 +132,6 @@ Friend Class Form3
 
     End Sub
     Private Sub Picture1_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles Picture1.MouseClick
-        Dim button As Short = e.Button \ &H100000
-        Dim shiftKeyIsDown As Short = Control.ModifierKeys \ &H10000
-
-        Dim popupMenu As New ContextMenuStrip
-
     End Sub
 
     Private Sub OpenItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles OpenItem.Click

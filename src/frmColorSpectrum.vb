@@ -6,20 +6,12 @@ Option Explicit On
 Friend Class frmColorSpectrum
 	Inherits System.Windows.Forms.Form
 	
-	Dim debugf1 As Integer 'start value of rScrollBar
-	Dim debugf2 As Integer 'start value of gScrollBar
-	Dim debugf3 As Integer 'start value of bScrollBar
-	
 	Private Sub frmColorSpectrum_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
 		
-		debugf1 = colSetSpectrum.rRGB
-		debugf2 = colSetSpectrum.gRGB
-		debugf3 = colSetSpectrum.bRGB
-		
 		' Value throws ArgumentOutOfRangeException when a stored channel lies outside 0 to 255.
-		rScr.Value = debugf1
-		gScr.Value = debugf2
-		bScr.Value = debugf3
+		rScr.Value = colSetSpectrum.rRGB
+		gScr.Value = colSetSpectrum.gRGB
+		bScr.Value = colSetSpectrum.bRGB
 		
 		' Setting Value from code raises no Scroll event, so the readouts are filled here.
 		rLabel.Text = CStr(rScr.Value)
@@ -35,13 +27,9 @@ Friend Class frmColorSpectrum
 	''' </summary>
 	Private Sub frmColorSpectrum_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		'back up
-		debugf1 = rScr.Value
-		debugf2 = gScr.Value
-		debugf3 = bScr.Value
-		
-		colSetSpectrum.rRGB = debugf1
-		colSetSpectrum.gRGB = debugf2
-		colSetSpectrum.bRGB = debugf3
+		colSetSpectrum.rRGB = rScr.Value
+		colSetSpectrum.gRGB = gScr.Value
+		colSetSpectrum.bRGB = bScr.Value
 	End Sub
 	
 	Private Sub rScr_Change(ByVal newScrollValue As Integer)

@@ -2,20 +2,15 @@ Option Strict Off
 Option Explicit On
 Friend Class frmColorWave
 	Inherits System.Windows.Forms.Form
-	'形成画面上のカラーパレットの先頭値を指定します。
-	Dim debugf1, debugf2, debugf3 As Integer
 	
 	''' <summary>
 	''' colSetwave values must lie in 0 to 255, or assigning them to a slider's Value throws. Labels
 	''' and preview are set here because setting Value in code raises no Scroll event.
 	''' </summary>
 	Private Sub frmColorWave_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
-		debugf1 = colSetwave.rRGB
-		debugf2 = colSetwave.gRGB
-		debugf3 = colSetwave.bRGB
-		rScr.Value = debugf1
-		gScr.Value = debugf2
-		bScr.Value = debugf3
+		rScr.Value = colSetwave.rRGB
+		gScr.Value = colSetwave.gRGB
+		bScr.Value = colSetwave.bRGB
 		rLabel.Text = CStr(rScr.Value)
 		gLabel.Text = CStr(gScr.Value)
 		bLabel.Text = CStr(bScr.Value)
@@ -28,12 +23,9 @@ Friend Class frmColorWave
 	Private Sub frmColorWave_FormClosed(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed
 		' Copies the final slider positions back, so colSetwave matches the sliders whenever the
 		' form closes.
-		debugf1 = rScr.Value
-		debugf2 = gScr.Value
-		debugf3 = bScr.Value
-		colSetwave.rRGB = debugf1
-		colSetwave.gRGB = debugf2
-		colSetwave.bRGB = debugf3
+		colSetwave.rRGB = rScr.Value
+		colSetwave.gRGB = gScr.Value
+		colSetwave.bRGB = bScr.Value
 	End Sub
 	
 	''' <summary>

@@ -22,9 +22,6 @@ Module Module3ScaleParam
         ' Slider position 5 gives a factor of 1; 10 gives 2.
         waveScaleHeightParam = valsliderYScaleParam / 5
 
-        Dim ga As Double
-        ga = valsliderYScaleParam / Form1.sliderYScaleParam.Maximum
-
     End Function
 
 End Module

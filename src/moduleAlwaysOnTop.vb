@@ -24,21 +24,14 @@ Module moduleAlwaysOnTop
         Const SWP_NOSIZE As Short = 1
         Const SWP_NOMOVE As Short = 2
 
-        ' The rectangle is never filled, so all coordinates are zero; SWP_NOSIZE and SWP_NOMOVE
-        ' make SetWindowPos ignore them.
-        Dim form_rect As New RectangleF
-        Dim form_x As Object, form_y As Object, form_width As Object, form_height As Object
-        form_x = form_rect.Left
-        form_y = form_rect.Top
-        form_width = form_rect.Right - form_rect.Left
-        form_height = form_rect.Bottom - form_rect.Top
+        ' SWP_NOSIZE and SWP_NOMOVE make SetWindowPos ignore the position and size, given as zero.
 
         If OnTop = 1 Then
             ' SWP_SHOWWINDOW also shows the window if it is hidden.
-            SetWindowPos(form_hwndl, HWND_NOTOPMOST, form_x, form_y, form_width, form_height, SWP_SHOWWINDOW Or SWP_NOSIZE Or SWP_NOMOVE)
+            SetWindowPos(form_hwndl, HWND_NOTOPMOST, 0, 0, 0, 0, SWP_SHOWWINDOW Or SWP_NOSIZE Or SWP_NOMOVE)
             OnTop = 0
         ElseIf OnTop = 0 Then
-            SetWindowPos(form_hwndl, HWND_TOPMOST, form_x, form_y, form_width, form_height, SWP_SHOWWINDOW Or SWP_NOSIZE Or SWP_NOMOVE)
+            SetWindowPos(form_hwndl, HWND_TOPMOST, 0, 0, 0, 0, SWP_SHOWWINDOW Or SWP_NOSIZE Or SWP_NOMOVE)
             OnTop = 1
         End If
 
