@@ -3,7 +3,7 @@ Module Analyze
 
     Function Analyzer(ByRef CELL As Integer, ByRef n As Integer)
         ' Subtracting 128 centres an 8-bit sample on zero; sample 200 adds 72^2/10 = 518.4.
-        Ana = Ana + (CELL - 128) ^ 2 / 10
+        Ana = Ana + (CELL - Ma) ^ 2 / 10
     End Function
 
     Function AnalyzerReset(ByVal n As Integer)

@@ -10,8 +10,7 @@ Imports System.Drawing
 Module Module1MainbasicModule
 
   ''' <summary>
-  ''' Frames per fps measurement. fpsIndicater divides by the literal 100, so both must change
-  ''' together.
+  ''' Frames per fps measurement.
   ''' </summary>
   Public Const fpsloopcountUnit As Short = 100
   ''' <summary>
@@ -377,7 +376,7 @@ L1:
       j = j + 1
 
       ' fps算定の為のループカウンタ
-      If j = fpsloopcountUnit * 1 Then
+      If j = fpsloopcountUnit Then
         Application.DoEvents()
         AnalyzerReset(n)
         AnalyzerResetFFT(n)
@@ -458,8 +457,6 @@ L1:
   End Function
 
   Function noabscancel()
-
-    Const Ma = 128
 
     Dim rs As Integer
     Dim gs As Integer
@@ -553,8 +550,8 @@ L1:
         ' Colour follows the sample's offset from 128: a sample of 192 scales green by 1.25 and
         ' blue by 0.75. The clamps below keep each channel in 0 to 255, as Color.FromArgb throws
         ' outside that range.
-        gs = gs * (1.0# + (CC(i) - 128) / 256.0#)
-        bs = bs * (1.0# - (CC(i) - 128) / 256.0#)
+        gs = gs * (1.0# + (CC(i) - Ma) / 256.0#)
+        bs = bs * (1.0# - (CC(i) - Ma) / 256.0#)
 
         If rs > 255 Then
             rs = 255
@@ -784,7 +781,6 @@ L1:
 
   Function noabscancel2()
 
-    Const Ma = 128
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -848,8 +844,6 @@ L1:
 
   Function doabscancel()
 
-    Const Ma = 128
-
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -912,7 +906,6 @@ L1:
 
   Function noabs()
 
-    Const Ma = 128
     Dim rs As Integer
     Dim gs As Integer
     Dim bs As Integer
@@ -972,8 +965,6 @@ L1:
   End Function
 
   Function doabs()
-
-    Const Ma = 128
 
     Dim rs As Integer
     Dim gs As Integer
@@ -1064,9 +1055,8 @@ L1:
       ' A window that crosses midnight gets the day's seconds back.
       If tm < 0 Then tm = tm + 86400
 
-      ' The literal 100 must equal fpsloopcountUnit, the frame count that triggers this call.
       ' Example: 100 frames in 2.5 s give fps = 40.
-      fps = 100 / tm
+      fps = fpsloopcountUnit / tm
 
       ' logic conditions are critical for compuing the frame/sec freq: AP1
 

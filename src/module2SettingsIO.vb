@@ -7,7 +7,7 @@ Imports VB6 = Microsoft.VisualBasic.Compatibility.VB6
 ''' </summary>
 Module Module2SettingsIO
 
-    Dim setfile
+    Dim setfile As String
     Public ELE() As Integer
     Private i As Integer
     ''' <summary>
@@ -22,7 +22,7 @@ Module Module2SettingsIO
     ''' </summary>
     Public Function windowsetsave()
 
-        ReDim ELE(34)
+        ReDim ELE(IOeLements)
         setfile = My.Application.Info.DirectoryPath
         setfile = setfile & "\" & "rspec6set.ini"
         ' Open the file for input.
@@ -48,7 +48,7 @@ Module Module2SettingsIO
 
         Else
 
-            FileOpen(1, CStr(setfile), OpenMode.Input)
+            FileOpen(1, setfile, OpenMode.Input)
 
             i = 0
 
@@ -121,7 +121,7 @@ thingf3f1:
 
 
         ' Output mode truncates the file, so all 35 entries are rewritten each time.
-        FileOpen(1, CStr(setfile), OpenMode.Output)
+        FileOpen(1, setfile, OpenMode.Output)
         For i = 0 To IOeLements
             PrintLine(1, ELE(i))
         Next i
@@ -139,7 +139,7 @@ thingf3f1:
         setfile = My.Application.Info.DirectoryPath
         setfile = setfile & "\" & "rspec6set.ini"
 
-        ReDim ELE(34)
+        ReDim ELE(IOeLements)
         ' Open the file for input.
         If Dir(setfile) = "" Then
 
@@ -171,7 +171,7 @@ Jumporf2:
 
         End If
 
-        FileOpen(1, CStr(setfile), OpenMode.Input)
+        FileOpen(1, setfile, OpenMode.Input)
 
         i = 0
 
