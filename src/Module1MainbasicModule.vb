@@ -146,7 +146,7 @@ Module Module1MainbasicModule
 
     Dim linedata As String
     Dim linedata_time As Double
-    Dim linedata_time_pt As Integer
+    Dim linedata_freq_pt As Integer
     Dim linedata_freq As Double
 
 
@@ -184,22 +184,22 @@ Module Module1MainbasicModule
     ' 511 → 1.
     For i = 0 To n - 1
       If i < n / 2 Then
-        linedata_time_pt = -(i + 1)
+        linedata_freq_pt = -(i + 1)
       End If
       If i >= n / 2 Then
-        linedata_time_pt = n - (i)
+        linedata_freq_pt = n - (i)
       End If
 
       If i < n / 2 Then
         ' Magnitude pairs bin i with its mirror n - i. For i = 0 this reads FFT(n), which lies
         ' inside the 2049-entry array.
         FFT_a = Math.Sqrt(Math.Abs(FFT(i) * FFT(-i + n)))
-        linedata = linedata_time * i & "," & CC(i) & "," & linedata_freq * linedata_time_pt & "," & FFT(i) & "," & linedata_freq * (i + 1) & "," & FFT_a
+        linedata = linedata_time * i & "," & CC(i) & "," & linedata_freq * linedata_freq_pt & "," & FFT(i) & "," & linedata_freq * (i + 1) & "," & FFT_a
       End If
 
       If i >= n / 2 Then
         ' Rows from the second half carry four columns, not the six named in the header.
-        linedata = linedata_time * i & "," & CC(i) & "," & linedata_freq * linedata_time_pt & "," & FFT(i)
+        linedata = linedata_time * i & "," & CC(i) & "," & linedata_freq * linedata_freq_pt & "," & FFT(i)
       End If
 
       PrintLine(2, linedata)
@@ -512,8 +512,8 @@ L1:
 
 
 
-    Dim mainedata As Integer
-    Dim avveradata As Integer
+    Dim maxfreqSpectrum As Integer
+    Dim maxfreqSpectrumHPF As Integer
     Dim linedata_freq As Double
 
     Dim x_indexWav1 As Single
@@ -728,7 +728,7 @@ L1:
         maxindexSpectrum = MaxIndexSerch(FFTBACKUP, output)
         ' Peak frequency is bin spacing times index: index 20 at 11025 / 512 gives about 430.66,
         ' shown as 431 Hz after CInt. The marker sits at the same x as that bin in the plot.
-        mainedata = CInt(linedata_freq * maxindexSpectrum)
+        maxfreqSpectrum = CInt(linedata_freq * maxindexSpectrum)
         x_indexSpMax = maxindexSpectrum / (n / 2.0#)
         Form3.Lbl_max.Visible = True
         Form3.PictureBox1.Visible = True
@@ -739,7 +739,7 @@ L1:
         Form3.PictureBox1.Left = CInt(Sx * x_indexSpMax)
         Form3.PictureBox1.Top = CInt(Sy / 2.0#)
 
-        Form3.Lbl_max.Text = "♪max: " & mainedata & "Hz ;  " & output
+        Form3.Lbl_max.Text = "♪max: " & maxfreqSpectrum & "Hz ;  " & output
 
     Else
         Form3.Lbl_max.Visible = False
@@ -751,7 +751,7 @@ L1:
         maxindexSpectrumHPF = HPF150HzMax(FFTBACKUP, outputHPF)
 
 
-        avveradata = CInt(linedata_freq * maxindexSpectrumHPF)
+        maxfreqSpectrumHPF = CInt(linedata_freq * maxindexSpectrumHPF)
         x_indexSpMaxHPF = maxindexSpectrumHPF / (n / 2.0#)
 
         Form3.Lbl_maxHPF.Visible = True
@@ -764,7 +764,7 @@ L1:
         Form3.PictureBox2.Top = CInt(Sy / 2.0# + 8.0# * 3.0#)
 
         Form3.Lbl_maxHPF.Text = _
-        "♪peak: " & avveradata & "Hz ;  " & outputHPF & " ; HPF(150Hz)"
+        "♪peak: " & maxfreqSpectrumHPF & "Hz ;  " & outputHPF & " ; HPF(150Hz)"
 
     Else
         Form3.Lbl_maxHPF.Visible = False

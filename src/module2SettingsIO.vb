@@ -65,7 +65,7 @@ Module Module2SettingsIO
 
             'Form1 form
             If Form1.WindowState <> FormWindowState.Normal Then
-                GoTo thingf1f1
+                GoTo form1Done
             End If
             ' Reached only for a Normal window; a minimized or maximized one keeps the four values
             ' read from the file. Twips at 96 DPI: Top 100 px is saved as 1500.
@@ -73,28 +73,28 @@ Module Module2SettingsIO
             ELE(1) = VB6.PixelsToTwipsX(Form1.Left)
             ELE(2) = VB6.PixelsToTwipsY(Form1.Height)
             ELE(3) = VB6.PixelsToTwipsX(Form1.Width)
-thingf1f1:
+form1Done:
 
             'Form2 form
             If Form2.WindowState <> FormWindowState.Normal Then
-                GoTo thingf2f1
+                GoTo form2Done
             End If
             ELE(4) = VB6.PixelsToTwipsY(Form2.Top)
             ELE(5) = VB6.PixelsToTwipsX(Form2.Left)
             ELE(6) = VB6.PixelsToTwipsY(Form2.Height)
             ELE(7) = VB6.PixelsToTwipsX(Form2.Width)
-thingf2f1:
+form2Done:
 
             'Form3 form
             If Form3.WindowState <> FormWindowState.Normal Then
-                GoTo thingf3f1
+                GoTo form3Done
             End If
             ELE(8) = VB6.PixelsToTwipsY(Form3.Top)
             ELE(9) = VB6.PixelsToTwipsX(Form3.Left)
             ELE(10) = VB6.PixelsToTwipsY(Form3.Height)
             ELE(11) = VB6.PixelsToTwipsX(Form3.Width)
 
-thingf3f1:
+form3Done:
 
         End If
 
@@ -153,7 +153,6 @@ thingf3f1:
             Form2.Left = VB6.TwipsToPixelsX(7680)
             Form2.Height = VB6.TwipsToPixelsY(2025)
             Form2.Width = VB6.TwipsToPixelsX(4905)
-Jumporf2:
 
             Form3.Top = VB6.TwipsToPixelsY(3630)
             Form3.Left = VB6.TwipsToPixelsX(7680)
@@ -187,36 +186,36 @@ Jumporf2:
 
         'Form1 form
         If Form1.WindowState <> FormWindowState.Normal Then
-            GoTo thingf1
+            GoTo form1Done
         End If
         ' Twips back to pixels: 1500 at 96 DPI gives 100 px.
         Form1.Top = VB6.TwipsToPixelsY(ELE(0))
         Form1.Left = VB6.TwipsToPixelsX(ELE(1))
         Form1.Height = VB6.TwipsToPixelsY(ELE(2))
         Form1.Width = VB6.TwipsToPixelsX(ELE(3))
-thingf1:
+form1Done:
 
 
         'Form2 form
         If Form2.WindowState <> FormWindowState.Normal Then
-            GoTo thingf2
+            GoTo form2Done
         End If
         Form2.Top = VB6.TwipsToPixelsY(ELE(4))
         Form2.Left = VB6.TwipsToPixelsX(ELE(5))
         Form2.Height = VB6.TwipsToPixelsY(ELE(6))
         Form2.Width = VB6.TwipsToPixelsX(ELE(7))
-thingf2:
+form2Done:
 
         'Form3 form
         If Form3.WindowState <> FormWindowState.Normal Then
-            GoTo thingf3
+            GoTo form3Done
         End If
         Form3.Top = VB6.TwipsToPixelsY(ELE(8))
         Form3.Left = VB6.TwipsToPixelsX(ELE(9))
         Form3.Height = VB6.TwipsToPixelsY(ELE(10))
         Form3.Width = VB6.TwipsToPixelsX(ELE(11))
 
-thingf3:
+form3Done:
 
         colSetwave.rRGB = ELE(12)
         colSetwave.gRGB = ELE(13)
