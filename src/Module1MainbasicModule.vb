@@ -1048,9 +1048,9 @@ L1:
       tm = TimeOfDay.TimeOfDay.TotalSeconds
     ElseIf key = False Then
 
-      ' Code for fps value handler based on 1 sec basis: AP0
+      ' Code for fps value handler based on 1 sec basis
 
-      ' Compute fps the loop: AP0
+      ' Compute fps the loop
       tm = TimeOfDay.TimeOfDay.TotalSeconds - tm
       ' A window that crosses midnight gets the day's seconds back.
       If tm < 0 Then tm = tm + 86400
@@ -1058,7 +1058,7 @@ L1:
       ' Example: 100 frames in 2.5 s give fps = 40.
       fps = fpsloopcountUnit / tm
 
-      ' logic conditions are critical for compuing the frame/sec freq: AP1
+      ' logic conditions are critical for compuing the frame/sec freq
 
       If fps < 20 Then
       ElseIf fps > 40 Then
